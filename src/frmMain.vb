@@ -90,6 +90,11 @@ Public Class frmMain
         End If 'If (IO.File.Exists(tfn)) 
         Call P_getPatternFile()
         Call P_ProductListInit()
+        ' Mono lays out a ToolStripTextBox at a preferred width of 0, and gives a TextBox its own
+        ' context menu, which it shows instead of the ContextMenuStrip.
+        dName.TextBox.MinimumSize = New Size(150, 0)
+        dDescription.TextBox.MinimumSize = New Size(300, 0)
+        dText.ContextMenu = Nothing
     End Sub
 
     Private Sub P_ButtonsInit()
@@ -380,7 +385,7 @@ Public Class frmMain
             Next
 
             If ErrorList.Count > 0 Then
-                MsgBox(Join(ErrorList, vbCrLf), MsgBoxStyle.Critical)
+                MsgBox(Join(ErrorList.ToArray, vbCrLf), MsgBoxStyle.Critical)
                 Return False
             End If
         End If
@@ -589,6 +594,11 @@ Public Class frmMain
             XMLM.Mcros(index).Body = XMLM.Mcros(index).Body.Replace(Chr(&HA), vbCrLf)
         Next
 
+        dProduct.Text = XMLM.Product
+        dManor.Value = XMLM.Major
+        dMinor.Value = XMLM.Minor
+        SBP2.Text = $"XMLFile={XMLFile}"
+
         dSaveFull.Enabled = True
         dToolbar.Enabled = True
         dText.Enabled = True
@@ -765,7 +775,8 @@ Public Class frmMain
         Dim tString As String = sender.Tag
 
         If tText.Text.Length <> 0 Then
-            Dim currentLine As Integer = tText.GetLineFromCharIndex(tText.SelectionStart)
+            ' Mono counts a caret at the very end of the text as one line further down.
+            Dim currentLine As Integer = Math.Min(tText.GetLineFromCharIndex(tText.SelectionStart), tText.Lines.Length - 1)
             Dim CR As String = vbCrLf
             If currentLine = tText.Lines.Length - 1 Then
                 tText.Text &= vbCrLf

@@ -12,7 +12,7 @@ Public Class frmView
     End Sub
 
     Private Sub Refresh_Click(sender As Object, e As EventArgs) Handles dRefresh.Click, mnuFile_Refresh.Click
-        dText.Text = My.Computer.FileSystem.ReadAllText(XMLFile)
+        dText.Text = My.Computer.FileSystem.ReadAllText(Me.Text)
         ' Must come after the Text assignment, which raises TextChanged and would otherwise leave
         ' the form marked as changed.
         isChanged = False
