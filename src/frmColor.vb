@@ -16,8 +16,9 @@ Public Class frmColor
         'TAB位置
         TempTabPos = TabPos
         ' This raises TextChanged, which applies the tab width to the preview; TempTabPos is set
-        ' first so both agree.
-        dTabPos.Text = TabPos
+        ' first so both agree. The text goes to the combo box itself: Mono's ToolStripComboBox
+        ' raises TextChanged before its combo box holds the new text.
+        dTabPos.ComboBox.Text = TabPos
         P_SetTab(dText, TempTabPos)
     End Sub
 
@@ -85,7 +86,7 @@ Public Class frmColor
             MsgBox("タブ間隔は数値で指定してください", MsgBoxStyle.Critical)
             ' Setting Text raises TextChanged again; TabPos is numeric, so that pass succeeds and
             ' the entry is dropped. An empty box also ends up here.
-            dTabPos.Text = TabPos
+            dTabPos.ComboBox.Text = TabPos
         End If
         'UIでタブがずれる場合があるため、表示の方だけ反映
         TempTabPos = dTabPos.Text

@@ -775,8 +775,9 @@ Public Class frmMain
         Dim tString As String = sender.Tag
 
         If tText.Text.Length <> 0 Then
-            ' Mono counts a caret at the very end of the text as one line further down.
-            Dim currentLine As Integer = Math.Min(tText.GetLineFromCharIndex(tText.SelectionStart), tText.Lines.Length - 1)
+            ' The caret's line is counted from the line breaks before it: Mono's
+            ' GetLineFromCharIndex numbers the lines from 1.
+            Dim currentLine As Integer = UBound(Split(tText.Text.Substring(0, tText.SelectionStart), vbCrLf))
             Dim CR As String = vbCrLf
             If currentLine = tText.Lines.Length - 1 Then
                 tText.Text &= vbCrLf

@@ -1,0 +1,55 @@
+''' <summary>
+''' The text box's menu and the slot buttons' menu.
+''' </summary>
+Public Class MenuTest
+    Inherits FormTest
+
+    <Fact>
+    Public Sub TextMenuInsertsPatternsAndIncludeTags()
+        Start()
+        Fill(0, "A", $"line1{vbCrLf}line2")
+        Main.dText.SelectionStart = 2
+        RightClick(Main.dText)
+        CType(Main.mnuText_Insert.DropDownItems(0), ToolStripMenuItem).DropDownItems(2).PerformClick()
+        Assert.Equal($"line1{vbCrLf}{vbTab}<Op id=""CutTransition"" mixEffectBlockIndex=""0""/>{vbCrLf}line2", Main.dText.Text)
+
+        Main.dText.SelectionStart = Main.dText.TextLength
+        Main.mnuText_IncludeInsert.ShowDropDown()
+        Assert.Equal({"CameraCut.txt"}, Main.mnuText_IncludeInsert.DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text))
+        Main.mnuText_IncludeInsert.DropDownItems(0).PerformClick()
+        Assert.EndsWith($"line2{vbTab}<!-- CameraCut -->{vbCrLf}{vbTab}<INCLUDE NAME=CameraCut.txt IN=# FRAMES=# />", Main.dText.Text)
+
+        RightClick(Main.dText)
+        Assert.False(Main.mnuText_Delete.Enabled)
+        Main.mnuText_SelectAll.PerformClick()
+        RightClick(Main.dText)
+        Main.mnuText_Delete.PerformClick()
+        Assert.Equal("", Main.dText.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SlotMenuCutsCopiesAndPastesAWholeMacro()
+        Start()
+        Fill(0, "Cam", "body", "desc")
+        RightClick(Main.BT01)
+        Assert.False(Main.mnuButton_Cut.Enabled)
+        Assert.False(Main.mnuButton_Paste.Enabled)
+        RightClick(Main.BT00)
+        Main.mnuButton_Cut.PerformClick()
+        Assert.Equal("00:", Main.BT00.Text)
+        Assert.Equal("", XMLM.Mcros(0).Name & XMLM.Mcros(0).Description & XMLM.Mcros(0).Body)
+
+        RightClick(Main.BT03)
+        Main.mnuButton_Paste.PerformClick()
+        RightClick(Main.BT03)
+        Main.mnuButton_Copy.PerformClick()
+        RightClick(Main.BT07)
+        Main.mnuButton_Paste.PerformClick()
+        Main.BT00.PerformClick()
+        For Each tIndex In {3, 7}
+            Assert.Equal({"Cam", "desc", "body"}, {XMLM.Mcros(tIndex).Name, XMLM.Mcros(tIndex).Description, XMLM.Mcros(tIndex).Body})
+        Next
+        Assert.Equal("03:Cam", Main.BT03.Text)
+        Assert.Equal("07:Cam", Main.BT07.Text)
+    End Sub
+End Class
