@@ -14,6 +14,7 @@ Public Class MenuTest
         Assert.Equal($"line1{vbCrLf}{vbTab}<Op id=""CutTransition"" mixEffectBlockIndex=""0""/>{vbCrLf}line2", Main.dText.Text)
 
         Main.dText.SelectionStart = Main.dText.TextLength
+        RightClick(Main.dText)
         Main.mnuText_IncludeInsert.ShowDropDown()
         Assert.Equal({"CameraCut.txt"}, Main.mnuText_IncludeInsert.DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text))
         Main.mnuText_IncludeInsert.DropDownItems(0).PerformClick()

@@ -40,6 +40,7 @@ Public Class StartTest
         Assert.Equal("21:A21", Main.BT01.Text)
         Assert.Equal("39:", Main.BT19.Text)
         Main.BT01.PerformClick()
+        Assert.True(Main.dName.Width > 0 AndAlso Main.dDescription.Width > 0)
         Assert.Equal("21", Main.dIndex.Text)
         Assert.Equal("A21", Main.dName.Text)
         Assert.Equal("body21", Main.dText.Text)
