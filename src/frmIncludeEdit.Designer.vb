@@ -42,7 +42,7 @@ Partial Class frmIncludeEdit
         Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.dClose, Me.dSave, Me.ToolStripLabel1, Me.dFileName})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
         Me.ToolStrip1.Name = "ToolStrip1"
-        Me.ToolStrip1.Size = New System.Drawing.Size(1067, 31)
+        Me.ToolStrip1.Size = New System.Drawing.Size(800, 31)
         Me.ToolStrip1.TabIndex = 0
         Me.ToolStrip1.Text = "ToolStrip1"
         '
@@ -78,7 +78,7 @@ Partial Class frmIncludeEdit
         Me.dText.Multiline = True
         Me.dText.Name = "dText"
         Me.dText.ScrollBars = System.Windows.Forms.ScrollBars.Both
-        Me.dText.Size = New System.Drawing.Size(1067, 778)
+        Me.dText.Size = New System.Drawing.Size(800, 545)
         Me.dText.TabIndex = 1
         Me.dText.WordWrap = False
         '
@@ -87,7 +87,7 @@ Partial Class frmIncludeEdit
         Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFile})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
-        Me.MenuStrip1.Size = New System.Drawing.Size(1067, 24)
+        Me.MenuStrip1.Size = New System.Drawing.Size(800, 24)
         Me.MenuStrip1.TabIndex = 2
         Me.MenuStrip1.Text = "MenuStrip1"
         '
@@ -116,7 +116,7 @@ Partial Class frmIncludeEdit
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1067, 833)
+        Me.ClientSize = New System.Drawing.Size(800, 600)
         Me.Controls.Add(Me.dText)
         Me.Controls.Add(Me.ToolStrip1)
         Me.Controls.Add(Me.MenuStrip1)
