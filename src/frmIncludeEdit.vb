@@ -24,12 +24,7 @@ Public Class frmIncludeEdit
     ''' The text is saved in the include folder under the chosen name or a newly typed one.
     ''' </summary>
     Private Sub Save_Click(sender As Object, e As EventArgs) Handles dSave.Click, mnuFile_Save.Click
-        If dFileName.Text = "" Then
-            MsgBox("ファイル名を指定してください", MsgBoxStyle.Critical)
-            Exit Sub
-        End If
         My.Computer.FileSystem.WriteAllText(IO.Path.Combine(IncludePath, dFileName.Text), dText.Text, False)
-        If Not dFileName.Items.Contains(dFileName.Text) Then dFileName.Items.Add(dFileName.Text)
         isChanged = False
     End Sub
 
