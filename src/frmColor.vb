@@ -23,7 +23,7 @@ Public Class frmColor
     End Sub
 
     Private Sub dCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dCancel.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub dOK_Click(sender As Object, e As EventArgs) Handles dOK.Click
@@ -45,7 +45,7 @@ Public Class frmColor
         ' Four lines in this order: font, text colour, background colour, tab width.
         My.Computer.FileSystem.WriteAllText(IO.Path.Combine(AppPath, "Setting.ini"), sFontString & vbCrLf & sForeColor & vbCrLf & sBackColor & vbCrLf & TabPos, False)
         'フォームを終了
-        Dispose()
+        Close()
     End Sub
 
     Private Sub dForeColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dForeColor.Click

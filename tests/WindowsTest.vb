@@ -15,6 +15,7 @@ Public Class WindowsTest
                 f.dOK.PerformClick()
             End Sub)
         Main.mnuSetting_TextBox.PerformClick()
+        Assert.True(Main.Enabled)
         Assert.Equal(6, TabPos)
         Assert.Equal(Color.Blue, Main.dText.ForeColor)
         Assert.Equal(Color.Ivory, Main.dText.BackColor)
@@ -29,6 +30,7 @@ Public Class WindowsTest
                 f.dCancel.PerformClick()
             End Sub)
         Main.mnuSetting_TextBox.PerformClick()
+        Assert.True(Main.Enabled)
         Assert.Equal(6, TabPos)
         Assert.Equal(Color.Blue, Main.dText.ForeColor)
     End Sub
