@@ -775,9 +775,9 @@ Public Class frmMain
         Dim tString As String = sender.Tag
 
         If tText.Text.Length <> 0 Then
-            ' The caret's line is counted from the line breaks before it: Mono's
-            ' GetLineFromCharIndex numbers the lines from 1.
-            Dim currentLine As Integer = UBound(Split(tText.Text.Substring(0, tText.SelectionStart), vbCrLf))
+            ' The caret's line is counted from the LFs before it, which end both CRLF and the bare
+            ' LF that Mono's Enter types: Mono's GetLineFromCharIndex numbers the lines from 1.
+            Dim currentLine As Integer = UBound(Split(tText.Text.Substring(0, tText.SelectionStart), vbLf))
             Dim CR As String = vbCrLf
             If currentLine = tText.Lines.Length - 1 Then
                 tText.Text &= vbCrLf

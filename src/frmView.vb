@@ -7,7 +7,7 @@ Public Class frmView
     End Sub
 
     Private Sub Save_Click(sender As Object, e As EventArgs) Handles dSave.Click, mnuFile_Save.Click
-        My.Computer.FileSystem.WriteAllText(Me.Text, dText.Text, False)
+        My.Computer.FileSystem.WriteAllText(Me.Text, Join(dText.Lines, vbCrLf), False)
         isChanged = False
     End Sub
 

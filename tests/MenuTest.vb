@@ -7,18 +7,18 @@ Public Class MenuTest
     <Fact>
     Public Sub TextMenuInsertsPatternsAndIncludeTags()
         Start()
-        Fill(0, "A", $"line1{vbCrLf}line2")
-        Main.dText.SelectionStart = 2
+        Fill(0, "A", $"line1{vbLf}line2{vbLf}line3")
+        Main.dText.SelectionStart = 11
         RightClick(Main.dText)
         CType(Main.mnuText_Insert.DropDownItems(0), ToolStripMenuItem).DropDownItems(2).PerformClick()
-        Assert.Equal($"line1{vbCrLf}{vbTab}<Op id=""CutTransition"" mixEffectBlockIndex=""0""/>{vbCrLf}line2", Main.dText.Text)
+        Assert.Equal($"line1{vbLf}line2{vbLf}{vbTab}<Op id=""CutTransition"" mixEffectBlockIndex=""0""/>{vbCrLf}line3", Main.dText.Text)
 
         Main.dText.SelectionStart = Main.dText.TextLength
         RightClick(Main.dText)
         Main.mnuText_IncludeInsert.ShowDropDown()
         Assert.Equal({"CameraCut.txt"}, Main.mnuText_IncludeInsert.DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text))
         Main.mnuText_IncludeInsert.DropDownItems(0).PerformClick()
-        Assert.EndsWith($"line2{vbTab}<!-- CameraCut -->{vbCrLf}{vbTab}<INCLUDE NAME=CameraCut.txt IN=# FRAMES=# />", Main.dText.Text)
+        Assert.EndsWith($"line3{vbTab}<!-- CameraCut -->{vbCrLf}{vbTab}<INCLUDE NAME=CameraCut.txt IN=# FRAMES=# />", Main.dText.Text)
 
         RightClick(Main.dText)
         Assert.False(Main.mnuText_Delete.Enabled)

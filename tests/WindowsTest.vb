@@ -48,7 +48,7 @@ Public Class WindowsTest
         Dim tView = Application.OpenForms.OfType(Of frmView).Single
         Assert.Equal(tPatterns, tView.Text)
         Assert.Equal(File.ReadAllText(tPatterns), tView.dText.Text)
-        tView.dText.Text = $"<#SW@X#>{vbCrLf}x"
+        tView.dText.Text = $"<#SW@X#>{vbLf}x"
         tView.dSave.PerformClick()
         Assert.Equal($"<#SW@X#>{vbCrLf}x", File.ReadAllText(tPatterns))
         File.WriteAllText(tPatterns, "changed on disk")
