@@ -973,9 +973,11 @@ Public Class frmMain
             tb.FlatAppearance.BorderColor = BT_Color_UNSelected
         Next
 
-        ' CurIndex is set before the fields are filled, so the TextChanged handlers write the name
-        ' and description into the target slot. The body reaches it only at the next write-back.
+        ' The name and description are stored here: a field set to the text it already shows raises
+        ' no TextChanged. The body reaches the target slot only at the next write-back.
         CurIndex = tIndex
+        XMLM.Mcros(tIndex).Name = Clip_Name
+        XMLM.Mcros(tIndex).Description = Clip_Description
 
         tbutton.ForeColor = BT_Color_Selected
         tbutton.FlatAppearance.BorderColor = BT_Color_Selected

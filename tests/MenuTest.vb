@@ -31,6 +31,7 @@ Public Class MenuTest
     <Fact>
     Public Sub SlotMenuCutsCopiesAndPastesAWholeMacro()
         Start()
+        Answer(DialogResult.OK)
         Fill(0, "Cam", "body", "desc")
         RightClick(Main.BT01)
         Assert.False(Main.mnuButton_Cut.Enabled)
@@ -46,6 +47,7 @@ Public Class MenuTest
         Main.mnuButton_Copy.PerformClick()
         RightClick(Main.BT07)
         Main.mnuButton_Paste.PerformClick()
+        Assert.Contains("<Macro index=""7"" name=""Cam"" description=""desc"">", SaveFull())
         Main.BT00.PerformClick()
         For Each tIndex In {3, 7}
             Assert.Equal({"Cam", "desc", "body"}, {XMLM.Mcros(tIndex).Name, XMLM.Mcros(tIndex).Description, XMLM.Mcros(tIndex).Body})
