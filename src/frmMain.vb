@@ -963,6 +963,12 @@ Public Class frmMain
 
         Dim tIndex As Integer = CInt(tbutton.Name.Substring(2, 2)) + PageIndex * 20
 
+        If CurIndex <> -1 Then
+            XMLM.Mcros(CurIndex).Name = dName.Text
+            XMLM.Mcros(CurIndex).Description = dDescription.Text
+            XMLM.Mcros(CurIndex).Body = dText.Text
+        End If
+
         ' Overwriting asks for confirmation when the target has either a name or a body.
         If XMLM.Mcros(tIndex).Name <> "" Or XMLM.Mcros(tIndex).Body <> "" Then
             If MsgBox("既に内容が指定されていますが上書きしますか？", MsgBoxStyle.OkCancel Or MsgBoxStyle.Question) = MsgBoxResult.Cancel Then Exit Sub

@@ -45,12 +45,13 @@ Public Class MenuTest
         Main.mnuButton_Paste.PerformClick()
         RightClick(Main.BT03)
         Main.mnuButton_Copy.PerformClick()
+        Main.dText.Text = "typed"
         RightClick(Main.BT07)
         Main.mnuButton_Paste.PerformClick()
         Assert.Contains("<Macro index=""7"" name=""Cam"" description=""desc"">", SaveFull())
         Main.BT00.PerformClick()
         For Each tIndex In {3, 7}
-            Assert.Equal({"Cam", "desc", "body"}, {XMLM.Mcros(tIndex).Name, XMLM.Mcros(tIndex).Description, XMLM.Mcros(tIndex).Body})
+            Assert.Equal({"Cam", "desc", If(tIndex = 3, "typed", "body")}, {XMLM.Mcros(tIndex).Name, XMLM.Mcros(tIndex).Description, XMLM.Mcros(tIndex).Body})
         Next
         Assert.Equal("03:Cam", Main.BT03.Text)
         Assert.Equal("07:Cam", Main.BT07.Text)
