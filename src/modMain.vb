@@ -42,13 +42,15 @@ Module modMain
     End Sub
 
     ''' <summary>
-    ''' This writes XMLM as XML to the project file, or to uFileName when one is given. The same
-    ''' project always gives the same bytes, which the close check relies on.
+    ''' This writes XMLM as XML to the project file, or to uFileName when one is given. Every line
+    ''' break, a body's LF typed under Mono too, is written as CRLF, as P_Open reads the bodies
+    ''' back, so the same project always gives the same bytes, which the close check relies on.
     ''' </summary>
     Public Sub XMLM_Save(Optional uFileName As String = "")
         If uFileName = "" Then uFileName = XMLMFile
-        Using sw As New IO.StreamWriter(uFileName, False, New Text.UTF8Encoding(False))
-            Call New Xml.Serialization.XmlSerializer(GetType(clsXMLM)).Serialize(sw, XMLM)
+        Dim tSettings As New Xml.XmlWriterSettings With {.Indent = True, .NewLineChars = vbCrLf, .NewLineHandling = Xml.NewLineHandling.Replace, .Encoding = New Text.UTF8Encoding(False)}
+        Using xw As Xml.XmlWriter = Xml.XmlWriter.Create(uFileName, tSettings)
+            Call New Xml.Serialization.XmlSerializer(GetType(clsXMLM)).Serialize(xw, XMLM)
         End Using
     End Sub
 

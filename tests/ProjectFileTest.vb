@@ -24,7 +24,7 @@ Public Class ProjectFileTest
         Start()
         Main.dProduct.Text = "ATEM Mini Pro ISO"
         Main.dManor.Value = 4
-        Fill(0, "First", $"line1{vbCrLf}line2")
+        Fill(0, "First", $"line1{vbLf}line2")
         Main.PG04.PerformClick()
         Fill(19, "Last", "body99", "d99")
         SaveFull()
@@ -46,6 +46,10 @@ Public Class ProjectFileTest
         Assert.Equal($"line1{vbCrLf}line2", Main.dText.Text)
         Assert.Equal({"Last", "d99", "body99"}, {XMLM.Mcros(99).Name, XMLM.Mcros(99).Description, XMLM.Mcros(99).Body})
         Assert.True(Main.Panel_Buttons.Enabled)
+        Answer(DialogResult.Cancel)
+        Main.Close()
+        Assert.Empty(Messages)
+        Assert.False(Main.Visible)
     End Sub
     <Fact>
     Public Sub CloseAsksOnlyForAChangedProjectAndSavesThePosition()
