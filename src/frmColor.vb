@@ -82,7 +82,8 @@ Public Class frmColor
 
     Private Sub dTabPos_TextChanged(sender As Object, e As EventArgs) Handles dTabPos.TextChanged
         '数値以外が入力された時エラー
-        If Not IsNumeric(dTabPos.Text) Then
+        ' A width too large for P_SetTab's Integer dialog units (4 a character) is refused too.
+        If Not IsNumeric(dTabPos.Text) OrElse Math.Abs(CDbl(dTabPos.Text)) > Integer.MaxValue \ 4 Then
             MsgBox("タブ間隔は数値で指定してください", MsgBoxStyle.Critical)
             ' Setting Text raises TextChanged again; TabPos is numeric, so that pass succeeds and
             ' the entry is dropped. An empty box also ends up here.

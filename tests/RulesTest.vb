@@ -62,10 +62,11 @@ Public Class RulesTest
         WhenShown(Of frmColor)(
             Sub(f)
                 f.dTabPos.ComboBox.Text = "x"
+                f.dTabPos.ComboBox.Text = "99999999999"
                 f.dOK.PerformClick()
             End Sub)
         Main.mnuSetting_TextBox.PerformClick()
-        Assert.Equal({"タブ間隔は数値で指定してください"}, Messages)
+        Assert.Equal({"タブ間隔は数値で指定してください", "タブ間隔は数値で指定してください"}, Messages)
         Assert.Equal(4, TabPos)
         Assert.EndsWith($"{vbCrLf}4", File.ReadAllText(Path.Combine(Dir, "Setting.ini")))
     End Sub
