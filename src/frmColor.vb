@@ -78,6 +78,7 @@ Public Class frmColor
         dlg.AllowVectorFonts = True
         If dlg.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
         dText.Font = dlg.Font
+        dText.ForeColor = dlg.Color
     End Sub
 
     Private Sub dTabPos_TextChanged(sender As Object, e As EventArgs) Handles dTabPos.TextChanged
