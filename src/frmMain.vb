@@ -131,8 +131,12 @@ Public Class frmMain
     '----------------------------------------------------------------
     Private Sub frmMain_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
         ' A changed project is detected by saving to tempXMLM.xml and comparing it byte for byte
-        ' with the project file. This check runs only once a project file name exists.
+        ' with the project file. This check runs only once a project file name exists; the body of
+        ' the open macro is written back first, as in BT_Click.
         If Not XMLMFile = "" Then
+            If (CurIndex <> -1) Then
+                XMLM.Mcros(CurIndex).Body = dText.Text
+            End If
             Dim tfn As String = IO.Path.Combine(AppPath, "tempXMLM.xml")
             XMLM_Save(tfn)
             If Not CompareFiles(XMLMFile, tfn) Then

@@ -63,9 +63,15 @@ Public Class ProjectFileTest
         Assert.True(Main.Visible)
 
         Main.dName.Text = "Cam1"
+        Main.dText.Text = "edited"
+        Main.Close()
+        Assert.Equal(2, Messages.Count)
+        Assert.True(Main.Visible)
+
+        Main.dText.Text = "body"
         Main.Left = 12
         Main.Close()
-        Assert.Single(Messages)
+        Assert.Equal(2, Messages.Count)
         Assert.False(Main.Visible)
         Assert.Equal($"12, {Main.Top}, {Main.Width}, {Main.Height}", File.ReadAllText(Path.Combine(Dir, "WindowRect.ini")))
     End Sub
