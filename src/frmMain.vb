@@ -131,9 +131,9 @@ Public Class frmMain
     '----------------------------------------------------------------
     Private Sub frmMain_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
         ' A changed project is detected by saving to tempXMLM.xml and comparing it byte for byte
-        ' with the project file. This check runs only once a project file name exists; the body of
-        ' the open macro is written back first, as in BT_Click.
-        If Not XMLMFile = "" Then
+        ' with the project file. This check runs only once the project file has been written; the
+        ' body of the open macro is written back first, as in BT_Click.
+        If IO.File.Exists(XMLMFile) Then
             If (CurIndex <> -1) Then
                 XMLM.Mcros(CurIndex).Body = dText.Text
             End If

@@ -110,13 +110,17 @@ Public MustInherit Class FormTest
     End Sub
 
     ''' <summary>
-    ''' The next file dialog, Mono's own form, is answered with uFileName.
+    ''' The next file dialog, Mono's own form, is answered with uFileName, or cancelled with Nothing.
     ''' </summary>
     Protected Sub AnswerFile(uFileName As String)
         Dim tDone As Boolean = False
         OnForm(Function(f) f.GetType.Name = "DialogForm" AndAlso Not tDone,
             Sub(f)
                 tDone = True
+                If uFileName Is Nothing Then
+                    CType(f.CancelButton, Button).PerformClick()
+                    Return
+                End If
                 f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = uFileName
                 CType(f.AcceptButton, Button).PerformClick()
             End Sub)

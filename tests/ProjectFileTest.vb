@@ -75,4 +75,19 @@ Public Class ProjectFileTest
         Assert.False(Main.Visible)
         Assert.Equal($"12, {Main.Top}, {Main.Width}, {Main.Height}", File.ReadAllText(Path.Combine(Dir, "WindowRect.ini")))
     End Sub
+
+    <Fact>
+    Public Sub CloseAfterTheExportDialogWasCancelledAsksNothing()
+        Start()
+        Fill(0, "Cam1", "body")
+        ' Outside the test's folder: Mono's file dialog keeps the folder it was cancelled in.
+        XMLMFile = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        AnswerFile(Nothing)
+        Main.dSaveFull.PerformClick()
+        Assert.False(File.Exists(XMLMFile))
+        Answer(DialogResult.Cancel)
+        Main.Close()
+        Assert.Empty(Messages)
+        Assert.False(Main.Visible)
+    End Sub
 End Class
