@@ -468,7 +468,7 @@ Public Class frmMain
             Else
                 ReDim Preserve tMacros(UBound(tMacros) + 1)
                 tMacros(UBound(tMacros)) = P_IncludeParamReplace(tcMcro.Body, tIndex)
-                tMacros(UBound(tMacros)) = $"<Macro index=""{tIndex}"" name=""{tMcro(tIndex).Name}"" description=""{tMcro(tIndex).Description}"">{vbCrLf}{tMacros(UBound(tMacros))}{vbCrLf}</Macro>"
+                tMacros(UBound(tMacros)) = $"<Macro index=""{tIndex}"" name=""{Security.SecurityElement.Escape(tMcro(tIndex).Name)}"" description=""{Security.SecurityElement.Escape(tMcro(tIndex).Description)}"">{vbCrLf}{tMacros(UBound(tMacros))}{vbCrLf}</Macro>"
             End If
         Next
         Dim tMacrosBuff = tSaveFull.Replace("##Macros##", Join(tMacros, vbCrLf))

@@ -8,12 +8,13 @@ Public Class ProjectFileTest
         Main.dManor.Value = 3
         Main.dMinor.Value = 7
         Fill(0, "Cam2", $"{vbTab}<!-- CameraCut -->{vbCrLf}{vbTab}<INCLUDE NAME=CameraCut.txt IN=Camera2 FRAMES=30 />", "cut to 2")
-        Fill(5, "Wait", $"{vbTab}<Op id=""MacroSleep"" frames=""30""/>")
+        Fill(5, "Wait", $"{vbTab}<Op id=""MacroSleep"" frames=""30""/>", "say ""go"" & <wait>")
         Dim tXML = SaveFull()
         Assert.True(File.Exists(XMLMFile))
         Assert.Contains("<Profile majorVersion=""3"" minorVersion=""7"" product=""ATEM Mini Pro"">", tXML)
         Assert.Contains($"<Macro index=""0"" name=""Cam2"" description=""cut to 2"">{vbCrLf}{vbTab}<!-- CameraCut -->{vbCrLf}{vbTab}{vbTab}<Op id=""PreviewInput"" mixEffectBlockIndex=""0"" input=""Camera2""/>", tXML)
-        Assert.Contains("<Op id=""MacroSleep"" frames=""30""/>" & vbCrLf & "</Macro>" & vbCrLf & "<Macro index=""5"" name=""Wait"" description="""">", tXML)
+        Assert.Contains("<Op id=""MacroSleep"" frames=""30""/>" & vbCrLf & "</Macro>" & vbCrLf & "<Macro index=""5"" name=""Wait"" description=""say &quot;go&quot; &amp; &lt;wait&gt;"">", tXML)
+        Call New Xml.XmlDocument().LoadXml(tXML)
         Assert.Equal(2, Text.RegularExpressions.Regex.Matches(tXML, "<Macro ").Count)
         Assert.DoesNotContain("INCLUDE", tXML)
         Assert.DoesNotContain("##", tXML)
