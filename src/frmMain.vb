@@ -725,13 +725,13 @@ Public Class frmMain
         Dim t = My.Computer.FileSystem.ReadAllText(PatternsFile)
         Dim w = Split(t, vbCrLf)
         For index = 0 To UBound(w)
-            If w(index).Length <> 0 AndAlso w(index).Substring(0, 2) = "<#" Then
+            If w(index).Length > 1 AndAlso w(index).Substring(0, 2) = "<#" Then
                 ReDim Preserve Patterns(UBound(Patterns) + 1)
                 Dim wws() = Split(w(index).Replace("<#", "").Replace("#>", "").Trim, "@")
                 Patterns(UBound(Patterns)).Group = wws(0)
                 Patterns(UBound(Patterns)).Name = wws(1)
                 ReDim Preserve Patterns(UBound(Patterns)).Text(-1)
-            Else
+            ElseIf UBound(Patterns) >= 0 Then
                 ReDim Preserve Patterns(UBound(Patterns)).Text(UBound(Patterns(UBound(Patterns)).Text) + 1)
                 Patterns(UBound(Patterns)).Text(UBound(Patterns(UBound(Patterns)).Text)) = w(index)
             End If

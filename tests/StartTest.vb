@@ -4,11 +4,13 @@ Public Class StartTest
     <Fact>
     Public Sub StartLoadsProductsPatternsAndSettings()
         File.WriteAllText(Path.Combine(Dir, "Setting.ini"), $"Courier New, 14pt{vbCrLf}Red{vbCrLf}Yellow{vbCrLf}8")
+        File.AppendAllText(Path.Combine(Dir, "Patterns.txt"), $"{vbCrLf}{vbTab}")
         Start(False)
         Assert.Equal({"ATEM Mini", "ATEM Mini Pro", "ATEM Mini Pro ISO", "ATEM Mini Extreme", "ATEM Mini Extreme ISO"}, Main.dProduct.Items.Cast(Of String))
         Dim tGroups = Main.mnuText_Insert.DropDownItems.Cast(Of ToolStripMenuItem).ToList
         Assert.Equal({"SW-スイッチング", "KEY-キー", "WAIT-ウェイト"}, tGroups.Select(Function(g) g.Text))
         Assert.Equal({"PGMにカメラ1", "PVWにカメラ2", "カット", "オート"}, tGroups(0).DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text))
+        Assert.Equal($"{vbTab}<Op id=""MacroSleep"" frames=""30""/>{vbCrLf}{vbTab}", tGroups(2).DropDownItems(0).Tag)
         Assert.Equal(Color.Red, Main.dText.ForeColor)
         Assert.Equal(Color.Yellow, Main.dText.BackColor)
         Assert.Equal(14.0F, Main.dText.Font.Size)
