@@ -523,7 +523,7 @@ Public Class frmMain
 
                 RetBuff = RetBuff.Replace(includeString, includeRead)
 
-                sp = InStr(ep, RetBuff, "<INCLUDE", CompareMethod.Text)
+                sp = InStr(sp + includeRead.Length, RetBuff, "<INCLUDE", CompareMethod.Text)
             Else
                 sp = 0
             End If
