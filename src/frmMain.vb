@@ -757,7 +757,7 @@ Public Class frmMain
 
             tSSToolStripMenuItem = New ToolStripMenuItem(tp.Name)
             tSSToolStripMenuItem.Tag = Join(tp.Text, vbCrLf)
-            AddHandler tSSToolStripMenuItem.Click, Sub(a0, a1) P_InsertPattern(a0, a1)
+            AddHandler tSSToolStripMenuItem.Click, AddressOf P_InsertPattern
 
             For Each t2 As ToolStripMenuItem In mnuText_Insert.DropDownItems
                 If t2.Tag = tp.Group Then
