@@ -53,7 +53,7 @@ Partial Class frmMain
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.dMinor = New System.Windows.Forms.NumericUpDown()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.dManor = New System.Windows.Forms.NumericUpDown()
+        Me.dMajor = New System.Windows.Forms.NumericUpDown()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.BT00 = New System.Windows.Forms.Button()
         Me.BT01 = New System.Windows.Forms.Button()
@@ -123,7 +123,7 @@ Partial Class frmMain
         Me.Panel2.SuspendLayout()
         Me.Panel1.SuspendLayout()
         CType(Me.dMinor, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.dManor, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dMajor, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.ToolStrip1.SuspendLayout()
         Me.mnuTextBoxContext.SuspendLayout()
         Me.dToolbar.SuspendLayout()
@@ -396,7 +396,7 @@ Partial Class frmMain
         '
         Me.Panel1.Controls.Add(Me.dMinor)
         Me.Panel1.Controls.Add(Me.Label2)
-        Me.Panel1.Controls.Add(Me.dManor)
+        Me.Panel1.Controls.Add(Me.dMajor)
         Me.Panel1.Controls.Add(Me.Label1)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.Panel1.Location = New System.Drawing.Point(0, 562)
@@ -429,19 +429,19 @@ Partial Class frmMain
         Me.Label2.TabIndex = 2
         Me.Label2.Text = "Minor"
         '
-        'dManor
+        'dMajor
         '
-        Me.dManor.BackColor = System.Drawing.Color.Black
-        Me.dManor.Dock = System.Windows.Forms.DockStyle.Left
-        Me.dManor.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.dManor.ForeColor = System.Drawing.Color.White
-        Me.dManor.Location = New System.Drawing.Point(78, 0)
-        Me.dManor.Name = "dManor"
-        Me.dManor.Size = New System.Drawing.Size(50, 23)
-        Me.dManor.TabIndex = 1
-        Me.dManor.TabStop = False
-        Me.dManor.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.dManor.Value = New Decimal(New Integer() {2, 0, 0, 0})
+        Me.dMajor.BackColor = System.Drawing.Color.Black
+        Me.dMajor.Dock = System.Windows.Forms.DockStyle.Left
+        Me.dMajor.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.dMajor.ForeColor = System.Drawing.Color.White
+        Me.dMajor.Location = New System.Drawing.Point(78, 0)
+        Me.dMajor.Name = "dMajor"
+        Me.dMajor.Size = New System.Drawing.Size(50, 23)
+        Me.dMajor.TabIndex = 1
+        Me.dMajor.TabStop = False
+        Me.dMajor.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.dMajor.Value = New Decimal(New Integer() {2, 0, 0, 0})
         '
         'Label1
         '
@@ -1090,7 +1090,7 @@ Partial Class frmMain
         Me.Panel2.ResumeLayout(False)
         Me.Panel1.ResumeLayout(False)
         CType(Me.dMinor, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.dManor, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dMajor, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ToolStrip1.ResumeLayout(False)
         Me.ToolStrip1.PerformLayout()
         Me.mnuTextBoxContext.ResumeLayout(False)
@@ -1137,7 +1137,7 @@ Partial Class frmMain
     Friend WithEvents Panel1 As Panel
     Friend WithEvents dMinor As NumericUpDown
     Friend WithEvents Label2 As Label
-    Friend WithEvents dManor As NumericUpDown
+    Friend WithEvents dMajor As NumericUpDown
     Friend WithEvents Label1 As Label
     Friend WithEvents ToolStrip1 As ToolStrip
     Friend WithEvents dNew As ToolStripButton

@@ -313,7 +313,7 @@ Public Class frmMain
         SBP2.Text = $"XMLFile={XMLFile}"
 
         XMLM.Product = dProduct.Text
-        XMLM.Major = dManor.Value
+        XMLM.Major = dMajor.Value
         XMLM.Minor = dMinor.Value
         XMLM.XMLFile = XMLFile
 
@@ -599,7 +599,7 @@ Public Class frmMain
         Next
 
         dProduct.Text = XMLM.Product
-        dManor.Value = XMLM.Major
+        dMajor.Value = XMLM.Major
         dMinor.Value = XMLM.Minor
         SBP2.Text = $"XMLFile={XMLFile}"
 

@@ -5,7 +5,7 @@ Public Class ProjectFileTest
     Public Sub SaveWritesTheProjectAndExportsTheFilledSlots()
         Start()
         Main.dProduct.Text = "ATEM Mini Pro"
-        Main.dManor.Value = 3
+        Main.dMajor.Value = 3
         Main.dMinor.Value = 7
         Fill(0, "Cam2", $"{vbTab}<!-- CameraCut -->{vbCrLf}{vbTab}<INCLUDE NAME=CameraCut.txt IN=Camera2 FRAMES=30 />", "cut to 2")
         Fill(5, "Wait", $"{vbTab}<Op id=""MacroSleep"" frames=""30""/>", "say ""go"" & <wait>")
@@ -24,7 +24,7 @@ Public Class ProjectFileTest
     Public Sub OpenRestoresTheSlotsProductVersionAndExportFile()
         Start()
         Main.dProduct.Text = "ATEM Mini Pro ISO"
-        Main.dManor.Value = 4
+        Main.dMajor.Value = 4
         Fill(0, "First", $"line1{vbLf}line2")
         Main.PG04.PerformClick()
         Fill(19, "Last", "body99", "d99")
@@ -41,7 +41,7 @@ Public Class ProjectFileTest
         Assert.Equal(Path.Combine(Dir, "show.XML"), XMLFile)
         Assert.Equal($"XMLFile={XMLFile}", Main.SBP2.Text)
         Assert.Equal("ATEM Mini Pro ISO", Main.dProduct.Text)
-        Assert.Equal(4D, Main.dManor.Value)
+        Assert.Equal(4D, Main.dMajor.Value)
         Assert.Equal("00:First", Main.BT00.Text)
         Assert.Equal("First", Main.dName.Text)
         Assert.Equal($"line1{vbCrLf}line2", Main.dText.Text)
