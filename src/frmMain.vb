@@ -216,7 +216,7 @@ Public Class frmMain
 
         ' The page is taken from the "00" to "04" suffix of the button name, not from its Tag.
         Dim cname As String = CType(sender, Button).Name.Substring(2)
-        P_PGSelect((CInt(cname)))
+        P_PGSelect(CInt(cname))
     End Sub
 
     Private Sub P_PGSelect(uIndex As Integer)
@@ -595,7 +595,7 @@ Public Class frmMain
 
         'Windows改行の対応　2023/06/30
         For index As Integer = 0 To XMLM.Mcros.Length - 1
-            XMLM.Mcros(index).Body = XMLM.Mcros(index).Body.Replace(Chr(&HA), vbCrLf)
+            XMLM.Mcros(index).Body = XMLM.Mcros(index).Body.Replace(vbLf, vbCrLf)
         Next
 
         dProduct.Text = XMLM.Product
@@ -782,10 +782,8 @@ Public Class frmMain
             ' The caret's line is counted from the LFs before it, which end both CRLF and the bare
             ' LF that Mono's Enter types: Mono's GetLineFromCharIndex numbers the lines from 1.
             Dim currentLine As Integer = UBound(Split(tText.Text.Substring(0, tText.SelectionStart), vbLf))
-            Dim CR As String = vbCrLf
             If currentLine = tText.Lines.Length - 1 Then
                 tText.Text &= vbCrLf
-                CR = ""
             End If
             tText.SelectionStart = tText.GetFirstCharIndexFromLine(currentLine + 1)
         Else
